@@ -20,20 +20,23 @@ Partial Public Class Form1
         mSession = New MAPI.Session()
         mSession.Logon()
 
-        'get first message in inbox
-        msg = mSession.Inbox.Messages.GetFirst()
+        Try
+            'get first message in inbox
+            msg = mSession.Inbox.Messages.GetFirst()
+            If msg Is Nothing Then Exit Sub
 
-        'get properties from message
-        from_text.Text = MsgProps.GetOneProp(msg, &HC1A001E) + " <" + MsgProps.GetOneProp(msg, &HC1F001E) + ">"
-        ' These late-bound values are converted implicitly, which needs Option Strict Off.
-        size_text.Text = MsgProps.GetOneProp(msg, &HE080003)
-        subj_text.Text = MsgProps.GetOneProp(msg, &H37001E)
-        date_pick.Value = MsgProps.GetOneProp(msg, &HE060040)
-        msg_text.Text = MsgProps.ReadStreamProp(msg, &H1000001E)
-
-        ' Every property read must come before this, because the message belongs to the session
-        ' being ended.
-        mSession.Logoff()
+            'get properties from message
+            from_text.Text = MsgProps.GetOneProp(msg, &HC1A001E) + " <" + MsgProps.GetOneProp(msg, &HC1F001E) + ">"
+            ' These late-bound values are converted implicitly, which needs Option Strict Off.
+            size_text.Text = MsgProps.GetOneProp(msg, &HE080003)
+            subj_text.Text = MsgProps.GetOneProp(msg, &H37001E)
+            date_pick.Value = MsgProps.GetOneProp(msg, &HE060040)
+            msg_text.Text = MsgProps.ReadStreamProp(msg, &H1000001E)
+        Finally
+            ' Every property read must come before this, because the message belongs to the session
+            ' being ended.
+            mSession.Logoff()
+        End Try
     End Sub
 
 End Class

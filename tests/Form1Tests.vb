@@ -28,4 +28,19 @@ Public Class Form1Tests
         IO.Directory.Delete(inbox, True)
     End Sub
 
+    ' An empty inbox leaves the fields empty instead of failing the load.
+    <Fact>
+    Public Sub LoadLeavesFieldsEmptyWhenInboxIsEmpty()
+        Dim inbox As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        IO.Directory.CreateDirectory(inbox)
+        Environment.SetEnvironmentVariable("MAPI_INBOX", inbox)
+
+        Using form As New vbnetSample.Form1()
+            form.Show()
+            Assert.Equal("", form.Controls("from_text").Text)
+            Assert.Equal("", form.Controls("subj_text").Text)
+        End Using
+        IO.Directory.Delete(inbox, True)
+    End Sub
+
 End Class
